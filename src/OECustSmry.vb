@@ -96,6 +96,7 @@ Public Class OECustSmry
         AlowEmail = Mid(DLLModule.sAccess, 7, 1) = "1"
 
         cmdPrnt.Visible = AlowPrnt
+        CompanyProfileToolStripMenuItem.Visible = AlowExport
         ' Print stays enabled even with an empty grid. RefrPrnt refuses when there are no rows.
         cmdPrnt.Enabled = True
 
@@ -207,7 +208,7 @@ Public Class OECustSmry
             xDays = DateDiff(DateInterval.Day, DLLModule.mdatefm, Now)
             xDays = xDays + 1
             If xDays > DLLModule.sReportLimitDays Then
-                DLLModule.mdatefm = Now.AddDays(DLLModule.sReportLimitDays * -1)
+                DLLModule.mdatefm = Now.AddDays(DLLModule.sReportLimitDays * -1 + 1)
                 DLLModule.mdateto = DLLModule.mdatefm.AddDays(30)
                 MsgBox("Please dont use date beyond { " & Format(DLLModule.mdatefm, DLLModule.sDtFormatMMM) & " } ")
                 datefm.Value = DLLModule.mdatefm
@@ -318,33 +319,35 @@ Public Class OECustSmry
         End With
 
         With DataGridView1
-            ' These names must match the query aliases. The grid looks them up without regard to
-            ' case.
+            ' These names must match the query aliases. The grid may look them up by their exact
+            ' name only.
             .Columns("rowid").Width = 35
             .Columns("CustomerId").Width = 75
             .Columns("PartyName").Width = 250
             .Columns("CustomerName").Width = 250
 
-            .Columns("qty").Width = 70
-            .Columns("qty").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns("Qty").Width = 70
+            .Columns("Qty").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns("amount").Width = 80
-            .Columns("amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns("Amount").Width = 80
+            .Columns("Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns("discamnt").Width = 80
-            .Columns("discamnt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns("DiscAmnt").Width = 80
+            .Columns("DiscAmnt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns("staxamnt").Width = 80
-            .Columns("staxamnt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns("StaxAmnt").Width = 80
+            .Columns("StaxAmnt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns("netamnt").Width = 80
-            .Columns("netamnt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns("NetAmnt").Width = 80
+            .Columns("NetAmnt").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         End With
 
         Me.Cursor = Cursors.Default
 
+        ' An empty result has no sums, so the boxes stay empty.
+        tqty.Text = ""
+        tamount.Text = ""
         On Error Resume Next
-        ' If the sum cannot be set, the box keeps its previous value.
         tqty.Text = dtTable.Compute("sum(qty)", "")
         ' The amount total is the sum of net amount, not of the Amount column.
         tamount.Text = dtTable.Compute("sum(netamnt)", "")
@@ -395,6 +398,21 @@ Public Class OECustSmry
                 .WebBrowser1.DocumentText = html
                 .ShowDialog()
             End With
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Needs a filled grid. Writes the HTML report to the chosen .xls file, which Excel opens.
+    ''' </summary>
+    Private Sub CompanyProfileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CompanyProfileToolStripMenuItem.Click
+        If DataGridView1.Rows.Count <= 0 Then
+            MsgBox("Data not exist for selected criteria")
+            Exit Sub
+        End If
+        Dim sfd As New SaveFileDialog
+        sfd.Filter = "Excel files (*.xls)|*.xls"
+        If sfd.ShowDialog() = DialogResult.OK Then
+            System.IO.File.WriteAllText(sfd.FileName, ConvertToHtmlFile())
         End If
     End Sub
 
@@ -540,6 +558,9 @@ Public Class OECustSmry
         Next
         '****************************************************************
         sb.Append("<tr align='center' valign='top'>")
+        sb.Append("<td align='left' valign='top' style='border: solid 1px blue;'>")
+        sb.Append("</td>")
+
         sb.Append("<td align='left' valign='top' style='border: solid 1px blue;'>")
         sb.Append("</td>")
 
