@@ -10,6 +10,14 @@ Public Class LookupTests
                End Sub
     End Function
 
+    Private Shared Function DoubleClick(ByVal iRow As Integer) As Action(Of Form)
+        Return Sub(f)
+                   Dim grid As DataGridView = DirectCast(f, HelpFrm).DataGridView1
+                   Dim p As Drawing.Point = grid.PointToScreen(grid.GetCellDisplayRectangle(0, iRow, False).Location)
+                   Process.Start(New ProcessStartInfo("xdotool", "mousemove --sync " & p.X + 5 & " " & p.Y + 5 & " click --repeat 2 1") With {.UseShellExecute = False}).WaitForExit()
+               End Sub
+    End Function
+
     <Fact>
     Public Sub ItemLookup_ByButtonAndF2_FillsItemCodeForShow()
         Session()
@@ -44,7 +52,8 @@ Public Class LookupTests
         Session()
         Dim frm As OECustSmry = Open()
         Show(frm)
-        Assert.Equal("HelpFrm", WithModal(Sub() frm.h_acctcdfm.PerformClick(), Pick(1)))
+        ' A double-click picks as Enter does.
+        Assert.Equal("HelpFrm", WithModal(Sub() frm.h_acctcdfm.PerformClick(), DoubleClick(1)))
         Assert.Equal("C2", frm.acctcdfm.Text)
         Assert.False(frm.cmdPrnt.Enabled)
     End Sub
