@@ -108,6 +108,11 @@ insert into ictran2026 values
 
     ''' <summary>Gives the form the X input focus, as a click on it does, and presses sKey.</summary>
     Public Sub Press(ByVal frm As Form, ByVal sKey As String)
-        Process.Start(New ProcessStartInfo("xdotool", "windowfocus --sync " & frm.Handle.ToInt64 & " key " & sKey) With {.UseShellExecute = False}).WaitForExit()
+        Xdotool("windowfocus --sync " & frm.Handle.ToInt64 & " key " & sKey)
+    End Sub
+
+    ''' <summary>Sends real X input events, as a person's keyboard and mouse do.</summary>
+    Public Sub Xdotool(ByVal sArgs As String)
+        Process.Start(New ProcessStartInfo("xdotool", sArgs) With {.UseShellExecute = False}).WaitForExit()
     End Sub
 End Module

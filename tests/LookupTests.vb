@@ -14,7 +14,7 @@ Public Class LookupTests
         Return Sub(f)
                    Dim grid As DataGridView = DirectCast(f, HelpFrm).DataGridView1
                    Dim p As Drawing.Point = grid.PointToScreen(grid.GetCellDisplayRectangle(0, iRow, False).Location)
-                   Process.Start(New ProcessStartInfo("xdotool", "mousemove --sync " & p.X + 5 & " " & p.Y + 5 & " click --repeat 2 1") With {.UseShellExecute = False}).WaitForExit()
+                   Xdotool("mousemove --sync " & p.X + 5 & " " & p.Y + 5 & " click --repeat 2 1")
                End Sub
     End Function
 
