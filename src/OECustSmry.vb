@@ -63,7 +63,7 @@ Public Class OECustSmry
     End Function
 
 
-    Private Sub GLTranlist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub OECustSmry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim curversion As String = ""
         Dim curassembly As String
         curassembly = Me.GetType.Assembly.GetName().Name
@@ -96,7 +96,7 @@ Public Class OECustSmry
         AlowEmail = Mid(DLLModule.sAccess, 7, 1) = "1"
 
         cmdPrnt.Visible = AlowPrnt
-        CompanyProfileToolStripMenuItem.Visible = AlowExport
+        ExportToExcelToolStripMenuItem.Visible = AlowExport
         ' Print stays enabled even with an empty grid. RefrPrnt refuses when there are no rows.
         cmdPrnt.Enabled = True
 
@@ -404,7 +404,7 @@ Public Class OECustSmry
     ''' <summary>
     ''' Needs a filled grid. Writes the HTML report to the chosen .xls file, which Excel opens.
     ''' </summary>
-    Private Sub CompanyProfileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CompanyProfileToolStripMenuItem.Click
+    Private Sub ExportToExcelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExportToExcelToolStripMenuItem.Click
         If DataGridView1.Rows.Count <= 0 Then
             MsgBox("Data not exist for selected criteria")
             Exit Sub
@@ -416,7 +416,7 @@ Public Class OECustSmry
         End If
     End Sub
 
-    Private Sub GLTranlist_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+    Private Sub OECustSmry_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -37,7 +37,7 @@ Public Class PrintTests
         Session()
         Dim frm As OECustSmry = Open()
         Assert.Equal("MessageBoxForm", WithModal(Sub() frm.cmdPrnt.PerformClick()))
-        Assert.Equal("MessageBoxForm", WithModal(Sub() frm.CompanyProfileToolStripMenuItem.PerformClick()))
+        Assert.Equal("MessageBoxForm", WithModal(Sub() frm.ExportToExcelToolStripMenuItem.PerformClick()))
     End Sub
 
     <Fact>
@@ -45,7 +45,7 @@ Public Class PrintTests
         Dim file As String = Session() & "/summary.xls"
         Dim frm As OECustSmry = Open()
         Show(frm)
-        Assert.Equal("DialogForm", WithModal(Sub() frm.CompanyProfileToolStripMenuItem.PerformClick(),
+        Assert.Equal("DialogForm", WithModal(Sub() frm.ExportToExcelToolStripMenuItem.PerformClick(),
                                              Sub(f)
                                                  f.Controls.OfType(Of ComboBox).First(Function(c) c.Text = "").Text = file
                                                  f.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
@@ -56,8 +56,8 @@ Public Class PrintTests
     <Fact>
     Public Sub Export_HiddenWithoutRight()
         Session("1111101")
-        Assert.False(Open().CompanyProfileToolStripMenuItem.Available)
+        Assert.False(Open().ExportToExcelToolStripMenuItem.Available)
         DLLModule.sAccess = "1111111"
-        Assert.True(Open().CompanyProfileToolStripMenuItem.Available)
+        Assert.True(Open().ExportToExcelToolStripMenuItem.Available)
     End Sub
 End Class
