@@ -6,7 +6,7 @@ Public Class OECustSmry
 
 #Region " Windows Form Designer generated code "
     Dim ActiInit As Int32
-    Private misErrors As VariantType
+    Private misErrors As Integer
     Dim mQuery As String
     Dim mErrMessage As String
     Dim AlowAdd As Boolean
@@ -41,7 +41,7 @@ Public Class OECustSmry
                 Dim rtbox As String
                 ' GetType.Name is the exact type name, so only these three control types turn
                 ' Enter into Tab. Every other control gets Enter as usual.
-                ctlname = Me.ActiveControl.GetType.Name.Trim.ToString.ToUpper
+                ctlname = Me.ActiveControl.GetType.Name.Trim.ToUpper
                 rtbox = "TextBox".ToUpper
                 If rtbox = ctlname Then
                     SendKeys.Send("{tab}")
@@ -71,7 +71,7 @@ Public Class OECustSmry
         ' The version is read only when the dll sits in sComponentPath. Otherwise the title ends
         ' with an empty release.
         If System.IO.File.Exists(DLLModule.sComponentPath & "\" & curassembly) Then
-            Dim dllinfo As Object = FileVersionInfo.GetVersionInfo(DLLModule.sComponentPath & "\" & curassembly)
+            Dim dllinfo As FileVersionInfo = FileVersionInfo.GetVersionInfo(DLLModule.sComponentPath & "\" & curassembly)
             curversion = dllinfo.FileVersion.ToString
         End If
 
@@ -183,12 +183,7 @@ Public Class OECustSmry
     ''' </summary>
     Private Sub cmdShowReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowReport.Click
         Dim sUnitSel As String
-        Dim brclist As String
-
-
         Dim varsubitem As Object
-
-        Dim dt As DateTime
 
         DLLModule.mdatefm = datefm.Value
         DLLModule.mdateto = dateto.Value
@@ -235,15 +230,12 @@ Public Class OECustSmry
 
         ' sales unit selection
         sUnitSel = ""
-        sUnitSel = ""
         For Each varsubitem In SUnitList.CheckedItems
             If Len(Trim(sUnitSel)) <> 0 Then
                 sUnitSel = sUnitSel & ","
             End If
             sUnitSel = sUnitSel & Strings.Left(UCase(varsubitem.ToString), 1)
         Next
-        ' Branch selection
-        brclist = ""
 
         misErrors = 0
         If misErrors > 0 Then
@@ -301,8 +293,6 @@ Public Class OECustSmry
         ' Sorted by customer id, then party name.
         mQuery = mQuery + "order by 1,2 "
 
-
-        dtTable = New DataTable("RptTable")
 
         dtTable = DBFunctions.getdataseq(DBFunctions.dsnCompType, DBFunctions.dsnCompStr, mQuery)
         DataGridView1.DataSource = dtTable.DefaultView
@@ -390,12 +380,10 @@ Public Class OECustSmry
         If destout = 1 Or destout = 2 Then
             Me.Cursor = Cursors.Default
 
-            Dim html As String = ""
-            html = ConvertToHtmlFile()
             Me.Cursor = Cursors.Default
             Dim prnfrm As New ShowHTMLRpt
             With prnfrm
-                .WebBrowser1.DocumentText = html
+                .WebBrowser1.DocumentText = ConvertToHtmlFile()
                 .ShowDialog()
             End With
         End If
@@ -466,10 +454,6 @@ Public Class OECustSmry
     End Sub
     'The function for converting the DataGrid data content to HTML string
     Private Function ConvertToHtmlFile() As String
-        Dim PrintMsg As String = ""
-        Dim sHdr As String
-        Dim sHdr1 As String
-
         Dim sb As New System.Text.StringBuilder()
         sb.Append("<html xmlns='http://www.w3.org/1999/xhtml'>")
         sb.Append("<head>")
@@ -490,14 +474,6 @@ Public Class OECustSmry
         sb.Append("<center><h3>" & "For the Period : " & Format(datefm.Value, DLLModule.sDtFormatMMM) & " - " & Format(dateto.Value, DLLModule.sDtFormatMMM) & "</center></h3>")
 
         sb.Append("<br />")
-        sHdr = ""
-        sHdr = "ROWID,CUSTOMERID,CUSTOMERNAME,"
-        sHdr = sHdr & "QTY,AMOUNT,DISCAMNT,STAXAMNT,NETAMNT"
-        sHdr = UCase(sHdr)
-        '
-        sHdr1 = ""
-        sHdr1 = "ROWID,QTY,AMOUNT,DISCAMNT,STAXAMNT,NETAMNT"
-        sHdr1 = UCase(sHdr1)
 
         sb.Append("<p class='ex1'>")
         sb.Append("<table width='100%' align='center' border='1px' cellpadding='5' cellspacing='0' ")
@@ -599,8 +575,7 @@ Public Class OECustSmry
 
         sb.Append("</body>")
         sb.Append("</html>")
-        PrintMsg = sb.ToString()
-        Return (PrintMsg)
+        Return sb.ToString()
     End Function
 
     Private Sub SUnitALL_Click(sender As Object, e As EventArgs) Handles SUnitALL.Click
