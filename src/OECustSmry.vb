@@ -380,7 +380,6 @@ Public Class OECustSmry
         If destout = 1 Or destout = 2 Then
             Me.Cursor = Cursors.Default
 
-            Me.Cursor = Cursors.Default
             Dim prnfrm As New ShowHTMLRpt
             With prnfrm
                 .WebBrowser1.DocumentText = ConvertToHtmlFile()
