@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 5 and 6: the item and customer lookups.
+''' The item and customer lookups.
 ''' </summary>
 Public Class LookupTests
     Private Shared Function Pick(ByVal iRow As Integer) As Action(Of Form)

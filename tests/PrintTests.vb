@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 3 and 4: Print and Export to Excel.
+''' Print and Export to Excel.
 ''' </summary>
 Public Class PrintTests
     Private Shared Function Report(ByVal frm As OECustSmry) As String

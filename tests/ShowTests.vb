@@ -1,6 +1,5 @@
 ''' <summary>
-''' Jobs 1, 2 and 7 to 10: open, Show, branch and sales-unit buttons, Enter, Close; then the
-''' rules of Show.
+''' Open, Show, branch and sales-unit buttons, Enter, Close; then the rules of Show.
 ''' </summary>
 Public Class ShowTests
     <Fact>
