@@ -55,7 +55,7 @@ Partial Class OECustSmry
         Me.Label5 = New System.Windows.Forms.Label()
         Me.itemcdfm = New System.Windows.Forms.TextBox()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
-        Me.SUnitDefault = New System.Windows.Forms.Button()
+        Me.SUnitNone = New System.Windows.Forms.Button()
         Me.SUnitALL = New System.Windows.Forms.Button()
         Me.SUnitList = New System.Windows.Forms.CheckedListBox()
         Me.Panel1.SuspendLayout()
@@ -231,7 +231,7 @@ Partial Class OECustSmry
         '
         Me.PanelAcct.BackColor = System.Drawing.Color.White
         Me.PanelAcct.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.PanelAcct.Controls.Add(Me.SUnitDefault)
+        Me.PanelAcct.Controls.Add(Me.SUnitNone)
         Me.PanelAcct.Controls.Add(Me.SUnitALL)
         Me.PanelAcct.Controls.Add(Me.SUnitList)
         Me.PanelAcct.Controls.Add(Me.h_acctcdfm)
@@ -409,17 +409,17 @@ Partial Class OECustSmry
         Me.DataGridView1.Size = New System.Drawing.Size(1407, 538)
         Me.DataGridView1.TabIndex = 312
         '
-        'SUnitDefault
+        'SUnitNone
         '
-        Me.SUnitDefault.BackColor = System.Drawing.Color.White
-        Me.SUnitDefault.Location = New System.Drawing.Point(989, 114)
-        Me.SUnitDefault.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
-        Me.SUnitDefault.Name = "SUnitDefault"
-        Me.SUnitDefault.Size = New System.Drawing.Size(136, 35)
-        Me.SUnitDefault.TabIndex = 491
-        Me.SUnitDefault.TabStop = False
-        Me.SUnitDefault.Text = "Select NONE"
-        Me.SUnitDefault.UseVisualStyleBackColor = False
+        Me.SUnitNone.BackColor = System.Drawing.Color.White
+        Me.SUnitNone.Location = New System.Drawing.Point(989, 114)
+        Me.SUnitNone.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.SUnitNone.Name = "SUnitNone"
+        Me.SUnitNone.Size = New System.Drawing.Size(136, 35)
+        Me.SUnitNone.TabIndex = 491
+        Me.SUnitNone.TabStop = False
+        Me.SUnitNone.Text = "Select NONE"
+        Me.SUnitNone.UseVisualStyleBackColor = False
         '
         'SUnitALL
         '
@@ -505,7 +505,7 @@ Partial Class OECustSmry
     Friend WithEvents h_acctcdfm As System.Windows.Forms.Button
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents acctcdfm As System.Windows.Forms.TextBox
-    Friend WithEvents SUnitDefault As System.Windows.Forms.Button
+    Friend WithEvents SUnitNone As System.Windows.Forms.Button
     Friend WithEvents SUnitALL As System.Windows.Forms.Button
     Friend WithEvents SUnitList As System.Windows.Forms.CheckedListBox
 End Class

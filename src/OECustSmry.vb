@@ -144,7 +144,7 @@ Public Class OECustSmry
         Next iCt
         SUnitList.Visible = True
         SUnitALL.Visible = True
-        SUnitDefault.Visible = True
+        SUnitNone.Visible = True
     End Sub
     Private Sub h_itemcdfm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles h_itemcdfm.Click
         itemcdfm.Text = HelpModule.HelpShow("itemcode", Me.Name, itemcdfm.Text, "itemcode", "")
@@ -589,7 +589,7 @@ Public Class OECustSmry
     ''' <summary>
     ''' Unchecking every unit removes the sales-unit filter, so the next run covers all units.
     ''' </summary>
-    Private Sub SUnitDefault_Click(sender As Object, e As EventArgs) Handles SUnitDefault.Click
+    Private Sub SUnitNone_Click(sender As Object, e As EventArgs) Handles SUnitNone.Click
         Dim i As Int32
         SUnitList.ClearSelected()
 

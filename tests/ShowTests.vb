@@ -47,7 +47,7 @@ Public Class ShowTests
         frm.BranDefault.PerformClick()
         frm.SUnitList.SetItemChecked(1, True)
         Assert.Equal("C2 5 50;", Show(frm))
-        frm.SUnitDefault.PerformClick()
+        frm.SUnitNone.PerformClick()
         frm.itemcdfm.Text = "11"
         Assert.Equal("C1 7 73.5;", Show(frm))
         frm.itemcdfm.Text = ""
@@ -104,7 +104,7 @@ Public Class ShowTests
         Dim frm As OECustSmry = Open()
         frm.SUnitALL.PerformClick()
         Assert.Equal(2, frm.SUnitList.CheckedItems.Count)
-        frm.SUnitDefault.PerformClick()
+        frm.SUnitNone.PerformClick()
         Assert.Equal(0, frm.SUnitList.CheckedItems.Count)
     End Sub
 
